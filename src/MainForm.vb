@@ -689,10 +689,10 @@ Public Class MainForm
                 If Not profitvisoki = -1 And profittekuci > profitvisoki Then
                     alert = alert & "Zarada je premasila postavljenu granicu" & vbCrLf & vbCrLf
                 End If
-                If Not promjeniski = -1 And promjeniski < zadnjacijena Then
+                If Not promjeniski = -1 And zadnjacijena < promjeniski Then
                     alert = alert & "Promjena cijene je ispod postavljene granice" & vbCrLf & vbCrLf
                 End If
-                If Not promjenivisoki = -1 And promjenivisoki > zadnjacijena Then
+                If Not promjenivisoki = -1 And zadnjacijena > promjenivisoki Then
                     alert = alert & "Promjena cijene je premasila postavljenu granicu" & vbCrLf & vbCrLf
                 End If
                 If Not alert = "" Then

@@ -6,8 +6,8 @@ Public Class SplashScreen
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Stores "1" under SakrijSplashScreen before closing.
-        MainForm.Postavke.Spremi("SakrijSplashScreen", "1")
+        ' Stores "1" under SakrijSplashScreen before closing when "Ne prikaži više" is ticked.
+        If CheckBox1.Checked Then MainForm.Postavke.Spremi("SakrijSplashScreen", "1")
         Me.Close()
     End Sub
 

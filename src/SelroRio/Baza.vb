@@ -104,7 +104,7 @@ Public Class Baza
 
 
     'executeReader, vraca broj recorda u rekordseu
-    Public Function Execute(ByVal sql As String) As Integer
+    Public Function Execute(ByVal sql As String, ByVal ParamArray vrijednosti() As Object) As Integer
 
         If IsDBConnected = False Then
             greskaPR = "Execute: Baza nije otvorena"
@@ -115,6 +115,7 @@ Public Class Baza
             dr = Nothing
             cmd = Nothing
             cmd = New SqlCeCommand(sql, conn)
+            Parametri(vrijednosti)
             dr = cmd.ExecuteReader
             cmd.Dispose()
         Catch ex As Exception
@@ -130,8 +131,8 @@ Public Class Baza
 
     'sucelje za citanje rekorset-a, upisuje ga u dvo-dimenzionalni niz, gdje je prvi elemenat broj fieldova 
     'a drugi je broj recordova
-    Public Function ExecuteEx(ByVal sql As String) As Integer
-        Me.Execute(sql)
+    Public Function ExecuteEx(ByVal sql As String, ByVal ParamArray vrijednosti() As Object) As Integer
+        Me.Execute(sql, vrijednosti)
         ' Execute clears greskaPR only on success, so a non-empty value here means this query
         ' failed.
         If greskaPR <> "" Then
@@ -166,7 +167,7 @@ Public Class Baza
     End Function
 
     'Execute No Response, vraca -1 ako ima error, vraca broj affected rows ako je OK
-    Public Function ExecuteNQ(ByVal sql As String) As Integer
+    Public Function ExecuteNQ(ByVal sql As String, ByVal ParamArray vrijednosti() As Object) As Integer
         If IsDBConnected = False Then
             Me.greskaPR = "ExecuteNQ: baza nije otvorena"
             Return -1
@@ -175,6 +176,7 @@ Public Class Baza
         Try
             cmd = Nothing
             cmd = New SqlCeCommand(sql, conn)
+            Parametri(vrijednosti)
             ExecuteNQ = cmd.ExecuteNonQuery
             cmd.Dispose()
         Catch ex As Exception
@@ -187,6 +189,13 @@ Public Class Baza
 
     End Function
 
+
+    'vrijednosti idu u naredbu kao parametri @p0, @p1, ...
+    Protected Sub Parametri(ByVal vrijednosti() As Object)
+        For i As Integer = 0 To UBound(vrijednosti)
+            cmd.Parameters.AddWithValue("@p" & i, vrijednosti(i))
+        Next
+    End Sub
 
     Public Function FilterSQL(ByVal sql As String) As String
         ' Every single quote is dropped, so a value like O'Hara is stored as OHara.
