@@ -130,9 +130,10 @@ Public Class PortfolioEditor
 
         ' Alarmi za odabranu dionicu
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
-        Dim a As New Alarmi
-        a.IDPortfolioZapis = CType(ListView1.SelectedItems(0).Tag, ComboBoxItem).id.ToString
-        a.ShowDialog()
+        Using a As New Alarmi
+            a.IDPortfolioZapis = CType(ListView1.SelectedItems(0).Tag, ComboBoxItem).id.ToString
+            a.ShowDialog()
+        End Using
 
     End Sub
 End Class

@@ -1,6 +1,7 @@
 ' Stand-in for the quote service that the URL setting names: an HttpListener on localhost at the
-' port given on the command line, answering from dionice.txt beside the program, one ticker a
-' line: ticker|full name|buy|sell|change|last price. The file is read at each request.
+' port given on the command line, answering from the data file named after it, or else dionice.txt
+' beside the program, one ticker a line: ticker|full name|buy|sell|change|last price. The file is
+' read at each request.
 '   <URL>lista   -> "TIKER|Full name" records joined by "-+-"
 '   <URL>TIKER   -> six "|" fields, buy, sell, change and last price in fields 1, 2, 3 and 5
 Imports System.IO
@@ -9,7 +10,10 @@ Imports System.Text
 
 Public Module Burza
 
+    Private datoteka As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dionice.txt")
+
     Public Sub Main(ByVal args() As String)
+        If args.Length > 1 Then datoteka = args(1)
         Dim slusatelj As New HttpListener
         slusatelj.Prefixes.Add("http://localhost:" & args(0) & "/")
         slusatelj.Start()
@@ -31,7 +35,7 @@ Public Module Burza
     ' Nothing for an unknown ticker.
     Public Function Odgovori(ByVal zahtjev As String) As String
         Dim lista As New List(Of String)
-        For Each linija As String In File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dionice.txt"))
+        For Each linija As String In File.ReadAllLines(datoteka)
             Dim f() As String = linija.Split("|"c)
             If f.Length <> 6 Then Continue For
             lista.Add(f(0) & "|" & f(1))
