@@ -2,7 +2,6 @@
 ' Baza and the editors call, handing the work on to SQLite through Mono.Data.Sqlite.
 ' The database file is the one named by Data Source, taken from the running program's folder
 ' (on the handheld \Program Files\SelroRio is that folder); the password is ignored.
-Imports System.Collections.Generic
 Imports System.Data.Common
 Imports System.IO
 Imports System.Text.RegularExpressions
