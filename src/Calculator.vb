@@ -116,8 +116,10 @@ Public Class Calculator
     End Sub
 
     Private Sub TipkaTocka_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaTocka.Click
-        ' InStr returns 0 when the point is absent, so only one point is ever added.
-        If InStr(Ekran.Text, ".") = 0 Then Ekran.Text &= "."
+        ' InStr returns 0 when the separator is absent, so only one is ever added. It is the
+        ' culture's own, as the display is read and shown in that culture.
+        Dim tocka As String = Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
+        If InStr(Ekran.Text, tocka) = 0 Then Ekran.Text &= tocka
     End Sub
 
     Private Sub TipkaMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaMinus.Click
@@ -151,7 +153,7 @@ Public Class Calculator
     ''' <summary>
     ''' With no pending operator, ResultVal stays 0 and the display shows 0. Operand1 and funkcija
     ''' are kept, so pressing = again repeats the operation on the shown value: 2 + 3 = shows 5,
-    ''' then = shows 7.
+    ''' then = shows 7. ObrisiEkran makes the next digit start a new number.
     ''' </summary>
     Private Sub TipkaJednako_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaJednako.Click
         Dim ResultVal As Double
@@ -165,6 +167,7 @@ Public Class Calculator
             If funkcija = "-" Then ResultVal = Operand1 - Operand2
         End If
         Ekran.Text = ResultVal.ToString
+        ObrisiEkran = True
 
     End Sub
 
@@ -173,11 +176,11 @@ Public Class Calculator
     End Sub
 
     Private Sub PromjenaPredznaka_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PromjenaPredznaka.Click
-        ' Replace strips every minus sign in the text, not only a leading one.
-        If InStr(Ekran.Text, "-") = 0 Then
+        ' Only a leading minus is the sign; one after E belongs to the exponent.
+        If InStr(Ekran.Text, "-") <> 1 Then
             Ekran.Text = "-" + Ekran.Text
         Else
-            Ekran.Text = Replace(Ekran.Text, "-", "")
+            Ekran.Text = Mid(Ekran.Text, 2)
         End If
     End Sub
 End Class

@@ -128,7 +128,7 @@ Public Class MainForm
         End If
 
         ' Napuni combo sa nazivima portfolija i postavi indeks
-        Me.AzurirajComboBox(Me.ComboBox1,CInt(zadnjiPortfolioID))
+        Me.AzurirajComboBox(Me.ComboBox1,CInt(Val(zadnjiPortfolioID)))
 
         Me.DozvoliOsvjezenje=True
     End Sub
@@ -275,11 +275,12 @@ Public Class MainForm
 
         Dim URL As String
         ' The ticker list comes from the URL setting with "lista" appended.
-        URL = Me.Postavke.dohvati("URL") & "lista"
+        URL = Me.Postavke.dohvati("URL")
         If Not Me.Postavke.greska = "" Or URL = "" Then
             Me.greska = "NapuniDioniceSve: nije se dohvatio URL iz baze"
             Return False
         End If
+        URL &= "lista"
 
         Dim Podatak As String
         Podatak = Me.D.Dohvati(URL)
@@ -567,9 +568,9 @@ Public Class MainForm
             If Rezultat = 0 Then
                 Me.sql = "INSERT INTO Dionice " _
                             & "(IDBurza,Tiker,PunoIme,Kupnja,Prodaja,PromjenaVrijednosti,ZadnjaVrijednost) VALUES (" _
-                            & "1,'" & Tiker & "','" & PunoIme & "','" & NovaKupnja.ToString & "','" _
-                            & NovaProdaja.ToString & "','" & NovaPromjenaVrijednosti.ToString & "','" _
-                            & NovaZadnjaVrijednost.ToString & "')"
+                            & "1,'" & Tiker & "','" & PunoIme & "','" & LijepaKupnja & "','" _
+                            & LijepaProdaja & "','" & LijepaPromjena & "','" _
+                            & LijepaZadnjaVrijednost & "')"
                 Rezultat = Me.B.ExecuteNQ(sql)
                 If Not Rezultat = 1 Then
                     DozvoliOsvjezenje = Me.DozvoliOsvjezenje

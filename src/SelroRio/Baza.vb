@@ -100,6 +100,7 @@ Public Class Baza
             greskaPR = "Open: " & ex.Message
             IsDBConnected = False
         End Try
+        Return IsDBConnected
     End Function
 
 
@@ -112,6 +113,7 @@ Public Class Baza
         End If
 
         Try
+            If Not dr Is Nothing Then dr.Close()
             dr = Nothing
             cmd = Nothing
             cmd = New SqlCeCommand(sql, conn)

@@ -39,8 +39,8 @@ Namespace SelroRio
         End Sub
 
         Public Sub New(ByRef ba As Baza)
-            bazaInterna = True
-            b = New Baza
+            bazaInterna = False
+            b = ba
         End Sub
 
         Public Function UcitajSve() As Boolean

@@ -119,6 +119,13 @@ Public Class Portfolios
             Return False
         End If
 
+        ' A name another portfolio already has is refused, as in Dodaj, since the name is the
+        ' collection key.
+        If KojiID(NoviNaziv) <> -1 And KojiID(NoviNaziv) <> KojiID(StariNaziv) Then
+            greska = "Promjeni: takav zapis vec postoji"
+            Return False
+        End If
+
         sql = "UPDATE Portfolio SET naziv='" + NoviNaziv + "' WHERE naziv='" + StariNaziv + "'"
         If b.ExecuteNQ(sql) <> 1 Then
             greska = "Nije se zapis promjenio u bazi"

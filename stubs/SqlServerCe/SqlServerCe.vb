@@ -101,6 +101,10 @@ Namespace System.Data.SqlServerCe
                 Return redovi(trenutni)(i)
             End Get
         End Property
+
+        Public Sub Close()
+            redovi.Clear()
+        End Sub
     End Class
 
 End Namespace

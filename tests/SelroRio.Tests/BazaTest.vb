@@ -54,8 +54,10 @@ Public Class BazaTest
         Assert.Equal(-3, b.Execute("SELECT x FROM Nema"))
         Assert.Equal(-1, b.ExecuteEx("SELECT x FROM Nema"))
         Assert.StartsWith("Execute: sql: SELECT x FROM Nema", b.greska)
+        Assert.True(b.Open("Data Source=DorroBexDB.sdf"))
         ' A database that can't be opened.
         File.Delete(Path.Combine(Mapa, "DorroBexDB.sdf"))
+        Assert.False(b.Open("Data Source=DorroBexDB.sdf"))
         Dim z As New Baza
         Assert.StartsWith("konstruktor: ", z.greska)
         Assert.Equal(-2, z.Execute("SELECT 1"))

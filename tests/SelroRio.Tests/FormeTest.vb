@@ -16,6 +16,9 @@ Public Class FormeTest
         ' A second = takes the shown value as the second operand again: 12 + 15.
         Pritisni(c.TipkaJednako)
         Assert.Equal("27", c.Ekran.Text)
+        ' A digit after = starts a new number.
+        Pritisni(c.Tipka4)
+        Assert.Equal("4", c.Ekran.Text)
         Pritisni(c.TipkaClear, c.Tipka5, c.TipkaPodjeli, c.Tipka0, c.TipkaJednako)
         Assert.Equal("0", c.Ekran.Text)
         c.Close()
@@ -32,6 +35,14 @@ Public Class FormeTest
         Assert.Equal("-1.5", c.Ekran.Text)
         Pritisni(c.PromjenaPredznaka)
         Assert.Equal("1.5", c.Ekran.Text)
+        ' In a culture with a decimal comma the key adds a comma, which the sums read as such.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("hr-HR")
+        Try
+            Pritisni(c.TipkaClear, c.Tipka1, c.TipkaTocka, c.Tipka5, c.TipkaPlus, c.Tipka1, c.TipkaJednako)
+            Assert.Equal("2,5", c.Ekran.Text)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+        End Try
         c.Close()
     End Sub
 

@@ -17,6 +17,12 @@ Public Class PortfolioEditorTest
         Assert.NotEqual(-1, f.Portfolios.KojiID("Drugi"))
         Assert.Equal({"Dodaj: takav zapis vec postoji"}, Dijalozi(Sub() ed.MenuItem3.PerformClick()))
 
+        ' Another portfolio's name is refused, and both stay.
+        ed.NazivBox.Text = "Moj"
+        Assert.Equal({"Promjeni: takav zapis vec postoji"}, Dijalozi(Sub() ed.MenuItem4.PerformClick()))
+        Assert.NotEqual(-1, f.Portfolios.KojiID("Drugi"))
+        Assert.Equal(1, b.ExecuteEx("SELECT ID FROM Portfolio WHERE Naziv='Moj'"))
+
         ed.NazivBox.Text = "Treci"
         Assert.Empty(Dijalozi(Sub() ed.MenuItem4.PerformClick()))
         Assert.Equal(-1, f.Portfolios.KojiID("Drugi"))
