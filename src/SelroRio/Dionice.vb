@@ -106,17 +106,17 @@ Namespace SelroRio
 
             Try
 
-                Dim kzhtml As HttpWebRequest
+                Dim zahtjev As HttpWebRequest
                 Dim odg As HttpWebResponse
 
-                kzhtml = CType(WebRequest.Create(url), HttpWebRequest)
-                kzhtml.Method = "GET"
-                odg = CType(kzhtml.GetResponse, HttpWebResponse)
+                zahtjev = CType(WebRequest.Create(url), HttpWebRequest)
+                zahtjev.Method = "GET"
+                odg = CType(zahtjev.GetResponse, HttpWebResponse)
                 Dim sr As New System.IO.StreamReader(odg.GetResponseStream)
-                Dohvati = (sr.ReadToEnd)
+                Dohvati = sr.ReadToEnd
                 sr.Close()
                 odg.Close()
-                kzhtml.Abort()
+                zahtjev.Abort()
                 greska = ""
             Catch ex As Exception
                 ' Any exception becomes an empty string, and the text is kept in greska.
