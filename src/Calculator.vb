@@ -2,7 +2,7 @@ Public Class Calculator
 
     Protected Operand1 As Double
     Protected Operand2 As Double
-    Protected UpisanOpernad1 As Boolean
+    Protected UpisanOperand1 As Boolean
     Protected ObrisiEkran As Boolean
     Protected funkcija As String
 
@@ -21,7 +21,7 @@ Public Class Calculator
     ''' </summary>
     Private Sub Calculator_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
         Ekran.Text = 0
-        UpisanOpernad1 = False
+        UpisanOperand1 = False
 
         funkcija = ""
         ObrisiEkran = False
@@ -110,7 +110,7 @@ Public Class Calculator
     ''' </summary>
     Private Sub TipkaPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaPlus.Click
         ObrisiEkran = True
-        UpisanOpernad1 = True
+        UpisanOperand1 = True
         Operand1 = Ekran.Text
         funkcija = "+"
     End Sub
@@ -124,28 +124,28 @@ Public Class Calculator
 
     Private Sub TipkaMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaMinus.Click
         ObrisiEkran = True
-        UpisanOpernad1 = True
+        UpisanOperand1 = True
         Operand1 = Ekran.Text
         funkcija = "-"
     End Sub
 
     Private Sub TipkaPuta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaPuta.Click
         ObrisiEkran = True
-        UpisanOpernad1 = True
+        UpisanOperand1 = True
         Operand1 = Ekran.Text
         funkcija = "*"
     End Sub
 
     Private Sub TipkaPodjeli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaPodjeli.Click
         ObrisiEkran = True
-        UpisanOpernad1 = True
+        UpisanOperand1 = True
         Operand1 = Ekran.Text
         funkcija = "/"
     End Sub
 
     Private Sub TipkaClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaClear.Click
         ObrisiEkran = False
-        UpisanOpernad1 = False
+        UpisanOperand1 = False
         funkcija = ""
         Ekran.Text = "0"
     End Sub
@@ -157,7 +157,7 @@ Public Class Calculator
     ''' </summary>
     Private Sub TipkaJednako_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipkaJednako.Click
         Dim ResultVal As Double
-        If UpisanOpernad1 Then
+        If UpisanOperand1 Then
             Operand2 = Ekran.Text
 
             If funkcija = "*" Then ResultVal = Operand1 * Operand2

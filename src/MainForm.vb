@@ -24,7 +24,7 @@ Public Class MainForm
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim P As New PortfolioEditor
-        Dim bla As String
+        Dim postavka As String
         Dim zadnjiPortfolioID As String
         Dim frmSplash As SplashScreen
         Dim zadnjiID As Integer
@@ -48,8 +48,8 @@ Public Class MainForm
         Me.Portfolios = New SelroRio.Portfolios
 
         ' Prikazi sliku
-        bla = Me.Postavke.dohvati("SakrijSplashScreen")
-        If bla <> "1" Then
+        postavka = Me.Postavke.dohvati("SakrijSplashScreen")
+        If postavka <> "1" Then
             DozvoliOsvjezenje=false
             frmSplash = New SplashScreen
             frmSplash.ShowDialog()
@@ -118,10 +118,10 @@ Public Class MainForm
         End If
 
         ' Pripazi na sansu da ti postavke prikaza alarma nije pokvarena
-        bla=Me.Postavke.dohvati("PrikazAlarma")
+        postavka=Me.Postavke.dohvati("PrikazAlarma")
         ' Only the exact value "1" turns alarms on; a missing or malformed setting leaves them
         ' off.
-        if bla="1" Then
+        if postavka="1" Then
             Me.PrikazAlarma=True
         Else
             Me.PrikazAlarma=fAlse
@@ -188,7 +188,7 @@ Public Class MainForm
         ' The local copy restores the earlier state after the editor closes instead of forcing
         ' refresh on.
         Dim DozvoliOsvjezenje As Boolean
-        Dim bla As String
+        Dim postavka As String
         Dim ZadnjiPortfolioID As Integer
 
         DozvoliOsvjezenje = Me.DozvoliOsvjezenje
@@ -196,10 +196,10 @@ Public Class MainForm
 
         PortfolioEditor.ShowDialog
 
-        bla = Me.Postavke.Dohvati("zadnjiPortfolioID")
+        postavka = Me.Postavke.Dohvati("zadnjiPortfolioID")
         ' The combo is rebuilt only when a zadnjiPortfolioID setting exists.
-        If Not bla = "" Then
-            ZadnjiPortfolioID = CInt(bla)
+        If Not postavka = "" Then
+            ZadnjiPortfolioID = CInt(postavka)
             Me.AzurirajComboBox(Me.COmboBox1,ZadnjiPortfolioID)
         End If
 
@@ -235,26 +235,26 @@ Public Class MainForm
     Public Function CD(ByVal broj As String) As String
 
         ' CD=Clean Dots
-        Dim B As String
-        B = Replace(broj, ".", "")
+        Dim Ocisceno As String
+        Ocisceno = Replace(broj, ".", "")
 
         If NumberFormatInfo.CurrentInfo.NumberDecimalSeparator <> "," Then
-            B = Replace(B, ",", ".")
+            Ocisceno = Replace(Ocisceno, ",", ".")
         End If
 
         ' Ako je uneseno samo "~", to je isto kao 0
-        If B = "~" Then
-            B = "0"
+        If Ocisceno = "~" Then
+            Ocisceno = "0"
         End If
 
         Try
-            If Not IsNumeric(B) Then
-                B = "0"
+            If Not IsNumeric(Ocisceno) Then
+                Ocisceno = "0"
             End If
         Catch ex As Exception
-            B = "0"
+            Ocisceno = "0"
         End Try
-        Return B
+        Return Ocisceno
 
     End Function
 
@@ -475,7 +475,7 @@ Public Class MainForm
         End If
 
         Dim S() As String
-        Dim JedenDio As String
+        Dim JedanDio As String
 
         Dim NovaKupnja As Double
         Dim NovaProdaja As Double
@@ -490,8 +490,8 @@ Public Class MainForm
             ' The request is the base URL followed by the ticker. A valid answer has exactly six
             ' "|" separated fields. Fields 1, 2, 3 and 5 give buy, sell, change and last value;
             ' fields 0 and 4 are not read.
-            JedenDio=Me.D.Dohvati(URL & Tiker)
-            If JedenDio = "" Then
+            JedanDio=Me.D.Dohvati(URL & Tiker)
+            If JedanDio = "" Then
                 DozvoliOsvjezenje = Me.DozvoliOsvjezenje
                 Me.DozvoliOsvjezenje = false
                 if Verbose then
@@ -504,7 +504,7 @@ Public Class MainForm
             End If
 
             ' Provjeri da greska nije nastala u komunikaciji sa internetom
-            S=Split(JedenDio,"|")
+            S=Split(JedanDio,"|")
             if Ubound(S,1)<>5 then
                 DozvoliOsvjezenje = Me.DozvoliOsvjezenje
                 Me.DozvoliOsvjezenje = false
@@ -612,16 +612,16 @@ Public Class MainForm
 
         Dim cijenaniska As Double
         Dim cijenavisoka As Double
-        Dim cijenadovoljnoniska As Double
+        Dim zadnjavrijednost As Double
         Dim profitniski As Double
         Dim profitvisoki As Double
         Dim promjeniski As Double
         Dim promjenivisoki As Double
         Dim profittekuci As Double
-        Dim zadnjacijena As Double
+        Dim promjenavrijednosti As Double
         Dim pr As Integer
         Dim i As Integer
-        Dim PrikazatiAlarme As Boolean
+        Dim DozvoliOsvjezenje As Boolean
         Dim alert As String
 
         If Not Me.PrikazAlarma Then
@@ -662,7 +662,7 @@ Public Class MainForm
                     profittekuci = CInt(Me.B(2, i)) * CDbl(Me.B(13, i)) - CInt(Me.B(2, i)) * CDbl(Me.B(1, i))
                     ' Change limits are compared against column 12, PromjenaVrijednosti, not
                     ' against the price.
-                    zadnjacijena = CDbl(Me.B(12, i))
+                    promjenavrijednosti = CDbl(Me.B(12, i))
                 Catch ex As Exception
                     Me.DozvoliOsvjezenje = False
                     MessageBox.Show("OdradiAlerte: greska u dohvacanju podataka iz baze")
@@ -673,15 +673,15 @@ Public Class MainForm
                 Try
                     ' Price limits use column 13. A last value of 0, or one that cannot be read,
                     ' skips both price checks.
-                    cijenadovoljnoniska = CDbl(Me.B(13, i))
+                    zadnjavrijednost = CDbl(Me.B(13, i))
                 Catch ex As Exception
-                    cijenadovoljnoniska = 0
+                    zadnjavrijednost = 0
                 End Try
 
-                If Not cijenaniska = -1 And cijenaniska > cijenadovoljnoniska And Not cijenadovoljnoniska = 0 Then
+                If Not cijenaniska = -1 And cijenaniska > zadnjavrijednost And Not zadnjavrijednost = 0 Then
                     alert = alert & "Cijena pre niska" & vbCrLf & vbCrLf
                 End If
-                If Not cijenavisoka = -1 And cijenavisoka < cijenadovoljnoniska And Not cijenadovoljnoniska = 0 Then
+                If Not cijenavisoka = -1 And cijenavisoka < zadnjavrijednost And Not zadnjavrijednost = 0 Then
                     alert = alert & "Cijena visoka" & vbCrLf & vbCrLf
                 End If
                 If Not profitniski = -1 And profittekuci < profitniski Then
@@ -690,20 +690,20 @@ Public Class MainForm
                 If Not profitvisoki = -1 And profittekuci > profitvisoki Then
                     alert = alert & "Zarada je premasila postavljenu granicu" & vbCrLf & vbCrLf
                 End If
-                If Not promjeniski = -1 And zadnjacijena < promjeniski Then
+                If Not promjeniski = -1 And promjenavrijednosti < promjeniski Then
                     alert = alert & "Promjena cijene je ispod postavljene granice" & vbCrLf & vbCrLf
                 End If
-                If Not promjenivisoki = -1 And zadnjacijena > promjenivisoki Then
+                If Not promjenivisoki = -1 And promjenavrijednosti > promjenivisoki Then
                     alert = alert & "Promjena cijene je premasila postavljenu granicu" & vbCrLf & vbCrLf
                 End If
                 If Not alert = "" Then
                     ' The flag is saved and restored so the message box does not turn on a refresh
                     ' that was off.
-                    PrikazatiAlarme = Me.DozvoliOsvjezenje
+                    DozvoliOsvjezenje = Me.DozvoliOsvjezenje
                     Me.DozvoliOsvjezenje = False
                     alert = "Dionica " & Me.B(0, i) & vbCrLf & vbCrLf & alert
                     MessageBox.Show(alert)
-                    Me.DozvoliOsvjezenje = PrikazatiAlarme
+                    Me.DozvoliOsvjezenje = DozvoliOsvjezenje
                 End If
             Next
     End Function
@@ -717,12 +717,12 @@ Public Class MainForm
 
         If Not Screen.PrimaryScreen.WorkingArea.Width = Me.SirinaEkrana And Screen.PrimaryScreen.WorkingArea.Width > 0 And Me.SirinaEkrana > 0 then
             Me.SirinaEkrana = Screen.PrimaryScreen.WorkingArea.Width
-            Me.PromjeniPolozajElemntaNaFormi
+            Me.PromjeniPolozajElemenataNaFormi
         end If
 
     End Sub
 
-    Protected Sub PromjeniPolozajElemntaNaFormi
+    Protected Sub PromjeniPolozajElemenataNaFormi
 
         Dim Sirina As Integer
         Sirina=Screen.PrimaryScreen.WorkingArea.Width
