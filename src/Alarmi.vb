@@ -33,7 +33,7 @@ Public Class Alarmi
 
         Else
 
-            sCijenaLow = B.CD(CijenaLowBox.Text).ToString
+            sCijenaLow = B.CD(CijenaLowBox.Text)
 
             ' A price that CD turns into 0 is also stored as -1.
             If sCijenaLow = "0" Then
@@ -49,7 +49,7 @@ Public Class Alarmi
             sCijenaHi = "-1"
 
         Else
-            sCijenaHi = B.CD(CijenaHiBox.Text).ToString
+            sCijenaHi = B.CD(CijenaHiBox.Text)
 
             ' Checked only when the high limit is set. Low 5 with an empty high saves 5 and -1,
             ' while low 5 with high 3 shows the message and saves nothing. An empty low is -1, so

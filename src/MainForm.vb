@@ -107,7 +107,7 @@ Public Class MainForm
             ' Ucestalost is in seconds; 0 turns the timer off.
             Me.VrijemeOsvjezenja=me.Postavke.dohvati("Ucestalost")
             if me.VrijemeOsvjezenja=0 then
-                me.Timer1.Enabled = fAlse
+                me.Timer1.Enabled = False
             else
                 'Pazi da me duzina osvjezenja ne "uspori" rad aplikacije
                 if me.VrijemeOsvjezenja<60 then me.VrijemeOsvjezenja=60
@@ -124,7 +124,7 @@ Public Class MainForm
         if postavka="1" Then
             Me.PrikazAlarma=True
         Else
-            Me.PrikazAlarma=fAlse
+            Me.PrikazAlarma=False
         End If
 
         ' Napuni combo sa nazivima portfolija i postavi indeks
@@ -151,7 +151,7 @@ Public Class MainForm
 
         Me.DozvoliOsvjezenje=False
 
-        zadnjiIdPortfolio = Me.Portfolios.KojiID(Me.COmboBox1.Text)
+        zadnjiIdPortfolio = Me.Portfolios.KojiID(Me.ComboBox1.Text)
         if zadnjiIdPortfolio="" then
             Me.DozvoliOsvjezenje=True
             Exit Sub
@@ -171,7 +171,7 @@ Public Class MainForm
 
         Dim zadnjiIdPortfolio As String
 
-        zadnjiIdPortfolio = Me.Portfolios.KojiID(Me.COmboBox1.Text)
+        zadnjiIdPortfolio = Me.Portfolios.KojiID(Me.ComboBox1.Text)
         if zadnjiIdPortfolio="" then
             Exit Sub
         End If
@@ -200,7 +200,7 @@ Public Class MainForm
         ' The combo is rebuilt only when a zadnjiPortfolioID setting exists.
         If Not postavka = "" Then
             ZadnjiPortfolioID = CInt(postavka)
-            Me.AzurirajComboBox(Me.COmboBox1,ZadnjiPortfolioID)
+            Me.AzurirajComboBox(Me.ComboBox1,ZadnjiPortfolioID)
         End If
 
         Me.DozvoliOsvjezenje = DozvoliOsvjezenje
@@ -262,7 +262,6 @@ Public Class MainForm
 
         ' Dohvati tikere sa interneta
 
-        Dim LinijaNaSvega As Integer
         Dim S() As String
         Dim S2() As String
         Dim Linija As String
@@ -271,7 +270,7 @@ Public Class MainForm
         ' The table is emptied before the download, so a failed download leaves DioniceSve empty
         ' and the next start downloads the list again.
         sql = "DELETE FROM DioniceSve"
-        LinijaNaSvega = Me.B.ExecuteNQ(sql)
+        Me.B.ExecuteNQ(sql)
 
         Dim URL As String
         ' The ticker list comes from the URL setting with "lista" appended.
@@ -302,8 +301,7 @@ Public Class MainForm
                 sql = "INSERT INTO DioniceSve (IDBurza,tiker,PunoIme) VALUES (1,'" _
                     & Me.B.FilterSQL(S2(0)) & "','" _
                     & Me.B.FilterSQL(S2(1)) & "')"
-                If Me.B.ExecuteNQ(sql) <> 1 Then
-                End If
+                Me.B.ExecuteNQ(sql)
             End If
 
         Next
@@ -323,8 +321,8 @@ Public Class MainForm
         Dim curID As String
         Dim pr As Integer
         Dim linija As Integer
-        If Not Me.COmboBox1.Text = "" Then
-            curID = Me.Portfolios.KojiID(Me.COmboBox1.Text).ToString
+        If Not Me.ComboBox1.Text = "" Then
+            curID = Me.Portfolios.KojiID(Me.ComboBox1.Text).ToString
             ' Saving on every fill makes the next start reopen the portfolio last shown.
             Me.Postavke.spremi("zadnjiPortfolioID",curID)
             If curID = "" Then
@@ -357,25 +355,25 @@ Public Class MainForm
                     Profit = Me.B(4, linija) * CInt(Me.B(2, linija)) - CDbl(Me.B(1, linija)) * CInt(Me.B(2, linija))
                 End If
                 Dim li As New ListViewItem
-                li.Text = Me.B(0, linija).toString
-                if Me.B(1,linija).ToString="-1" or Me.B(2,Linija).ToString="-1" then
+                li.Text = Me.B(0, linija)
+                if Me.B(1,linija)="-1" or Me.B(2,Linija)="-1" then
                     profit=0
                 End If
-                li.SubItems.Add(Me.dbl2str(CDbl(Me.B(4, linija).ToString)))
+                li.SubItems.Add(Me.dbl2str(CDbl(Me.B(4, linija))))
                 ' Quantity -1 is shown as an empty cell.
-                if Me.B(2,linija).ToString="-1" then
+                if Me.B(2,linija)="-1" then
                     li.SubItems.Add("")
                    else
-                    li.SubItems.Add(Me.B(2, linija).ToString)
+                    li.SubItems.Add(Me.B(2, linija))
                 End If
                 li.SubItems.add(CStr(CLng(Profit)))
-                li.SubItems.Add(Me.dbl2str(CDbl(Me.B(3, linija).ToString)))
+                li.SubItems.Add(Me.dbl2str(CDbl(Me.B(3, linija))))
                 L.Items.Add(li)
             Next
         ElseIf pr < 0 Then
             Dim DozvoliOsvjezenje As Boolean
             DozvoliOsvjezenje = Me.DozvoliOsvjezenje
-            Me.DozvoliOsvjezenje = fAlse
+            Me.DozvoliOsvjezenje = False
             MessageBox.Show("NapuniView: greska u komunikaciji s bazom " & Me.B.greska)
             Me.DozvoliOsvjezenje = DozvoliOsvjezenje
             Return False
@@ -390,7 +388,7 @@ Public Class MainForm
     ''' when none does. Setting SelectedIndex raises SelectedIndexChanged, which refills ListView1
     ''' and stores zadnjiPortfolioID.
     ''' </summary>
-    Private Function AzurirajComboBox(ByRef Combo As COmboBox,ByRef ZadnjiPortfolioID As Integer) As Boolean
+    Private Function AzurirajComboBox(ByRef Combo As ComboBox,ByRef ZadnjiPortfolioID As Integer) As Boolean
 
         Combo.Items.Clear()
 
@@ -462,12 +460,12 @@ Public Class MainForm
         Dim PunoIme As String
         If linija < 0 Then
             DozvoliOsvjezenje = Me.DozvoliOsvjezenje
-            Me.DozvoliOsvjezenje = fAlse
+            Me.DozvoliOsvjezenje = False
             if Verbose then
                 MessageBox.Show("AzuriranjeDionica: greska u komunikaciji s bazom")
             End If
             Me.DozvoliOsvjezenje = DozvoliOsvjezenje
-            Return fAlse
+            Return False
         End If
         If linija = 0 Then
             Me.StatusBar.text = "Nema niti jedan simbol sa podacima"
@@ -641,7 +639,7 @@ Public Class MainForm
         If pr = 0 Then
             Return true
         ElseIf pr < 0 Then
-            Return fAlse
+            Return False
         End If
 
             ' Provjeri za postojanje alerta

@@ -209,7 +209,7 @@ Public Class Baza
         'filter
         Dim filtered As String = FilterSQL(str)
         'check ZNAK
-        If NumberFormatInfo.CurrentInfo.NumberDecimalSeparator.ToString() = "." Then
+        If NumberFormatInfo.CurrentInfo.NumberDecimalSeparator = "." Then
             ' When both separators appear, the one that is not the decimal mark is dropped as a
             ' thousands mark: "1.234,5" becomes "1234.5".
             If InStr(str, ",", CompareMethod.Binary) > 0 And InStr(str, ".", CompareMethod.Binary) > 0 Then

@@ -48,7 +48,7 @@ Public Class Portfolios
             greska = "Dodaj: Greska u komunikacijom s bazom"
             Return False
         End If
-        If b(0, 0).ToString() = "1" Then
+        If b(0, 0) = "1" Then
             greska = "Dodaj: takav zapis vec postoji"
             Return False
         End If

@@ -35,7 +35,7 @@ Public Class Postavke
             greska = "Postavke::New: " + B.greska
             Return ""
         End If
-        Return B(0, 0).ToString()
+        Return B(0, 0)
     End Function
 
     Public Function Spremi(ByVal key As String, ByVal value As String) As Boolean
